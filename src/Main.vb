@@ -57,6 +57,44 @@ Partial Public Class Main
     Friend WithEvents TxtCurrentAngle3 As System.Windows.Forms.TextBox
     Friend WithEvents TxtCurrentAngle2 As System.Windows.Forms.TextBox
 
+    Private Sub Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        IsLoading = True
+        ReDim CameraCtrl(7)
+        ReDim CharCamera(3)
+        SetCameraCtrl()
+        ComboCameraCharacter.SelectedIndex = 0
+        IsLoading = False
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the window showing the game's values, a few times a second.
+    ''' </summary>
+    Private Sub TmrCamera_Tick(sender As Object, e As EventArgs) Handles TmrCamera.Tick
+        ReadCamera()
+        UpdateCameraReading()
+    End Sub
+
+    ''' <summary>
+    ''' Copies the selected character's defaults into the values of all its modes, then writes and
+    ''' shows them.
+    ''' </summary>
+    Private Sub BtnDefault_Click(sender As Object, e As EventArgs) Handles BtnDefault.Click
+        Dim i As Integer
+        For i = 0 To UBound(CharCamera(ComboCameraCharacter.SelectedIndex).Camera)
+            With CharCamera(ComboCameraCharacter.SelectedIndex).Camera(i)
+                .Distance = .DefaultDistance
+                .Vertical = .DefaultVertical
+                .Horizontal = .DefaultHorizontal
+                .Angle1 = .DefaultAngle1
+                .Angle2 = .DefaultAngle2
+                .Angle3 = .DefaultAngle3
+                .FOV = .DefaultFOV
+            End With
+        Next
+        SetCamera()
+        UpdateCameraReading()
+    End Sub
+
     ''' <summary>
     ''' Builds the UI row for every camera mode and fills each character's Camera array with its
     ''' memory address and default values. CameraCtrl and CharCamera must already be sized.
@@ -484,6 +522,41 @@ Partial Public Class Main
                     SetCamera(A, ComboCameraCharacter.SelectedIndex)
                     Exit For
                 End If
+            End With
+        Next
+
+    End Sub
+
+    ''' <summary>
+    ''' Scroll comes only from the user, so every call is an edit: the slider's Value goes into its
+    ''' field of the selected character's mode, which is then written.
+    ''' </summary>
+    Public Sub UpdateCameraFromTrackBar(ByRef TkCtrl As TrackBar)
+
+        If ComboCameraCharacter.SelectedIndex < 0 Then Exit Sub
+
+        Dim A As Integer
+        For A = 0 To UBound(CharCamera(ComboCameraCharacter.SelectedIndex).Camera)
+            With CharCamera(ComboCameraCharacter.SelectedIndex).Camera(A)
+                If CameraCtrl(A).TkDistance Is TkCtrl Then
+                    .Distance = TkCtrl.Value
+                ElseIf CameraCtrl(A).TkVertical Is TkCtrl Then
+                    .Vertical = TkCtrl.Value
+                ElseIf CameraCtrl(A).TkHorizontal Is TkCtrl Then
+                    .Horizontal = TkCtrl.Value
+                ElseIf CameraCtrl(A).TkAngle1 Is TkCtrl Then
+                    .Angle1 = TkCtrl.Value
+                ElseIf CameraCtrl(A).TkAngle2 Is TkCtrl Then
+                    .Angle2 = TkCtrl.Value
+                ElseIf CameraCtrl(A).TkAngle3 Is TkCtrl Then
+                    .Angle3 = TkCtrl.Value
+                ElseIf CameraCtrl(A).TkFOV Is TkCtrl Then
+                    .FOV = TkCtrl.Value
+                Else
+                    Continue For
+                End If
+                SetCamera(A, ComboCameraCharacter.SelectedIndex)
+                Exit For
             End With
         Next
 
