@@ -74,35 +74,31 @@ Public Class CameraControl
     ''' TextChanged fires on every keystroke and every code assignment to Text, so Main also
     ''' receives partial input such as an empty box or a lone minus sign.
     ''' </summary>
-    Private Sub TxtDistance_Scroll(sender As Object, e As EventArgs) Handles TxtDistance.TextChanged
+    Private Sub TxtDistance_TextChanged(sender As Object, e As EventArgs) Handles TxtDistance.TextChanged
         Main.UpdateCameraFromTextBox(Me.TxtDistance)
     End Sub
 
-    ''' <summary>
-    ''' The Handles clause, not the method name, picks the event, so these _Scroll handlers run on
-    ''' text edits.
-    ''' </summary>
-    Private Sub TxtVertical_Scroll(sender As Object, e As EventArgs) Handles TxtVertical.TextChanged
+    Private Sub TxtVertical_TextChanged(sender As Object, e As EventArgs) Handles TxtVertical.TextChanged
         Main.UpdateCameraFromTextBox(Me.TxtVertical)
     End Sub
 
-    Private Sub TxtHorizontal_Scroll(sender As Object, e As EventArgs) Handles TxtHorizontal.TextChanged
+    Private Sub TxtHorizontal_TextChanged(sender As Object, e As EventArgs) Handles TxtHorizontal.TextChanged
         Main.UpdateCameraFromTextBox(Me.TxtHorizontal)
     End Sub
 
-    Private Sub TxtAngle1_Scroll(sender As Object, e As EventArgs) Handles TxtAngle1.TextChanged
+    Private Sub TxtAngle1_TextChanged(sender As Object, e As EventArgs) Handles TxtAngle1.TextChanged
         Main.UpdateCameraFromTextBox(Me.TxtAngle1)
     End Sub
 
-    Private Sub TxtAngle2_Scroll(sender As Object, e As EventArgs) Handles TxtAngle2.TextChanged
+    Private Sub TxtAngle2_TextChanged(sender As Object, e As EventArgs) Handles TxtAngle2.TextChanged
         Main.UpdateCameraFromTextBox(Me.TxtAngle2)
     End Sub
 
-    Private Sub TxtAngle3_Scroll(sender As Object, e As EventArgs) Handles TxtAngle3.TextChanged
+    Private Sub TxtAngle3_TextChanged(sender As Object, e As EventArgs) Handles TxtAngle3.TextChanged
         Main.UpdateCameraFromTextBox(Me.TxtAngle3)
     End Sub
 
-    Private Sub TxtFOV_Scroll(sender As Object, e As EventArgs) Handles TxtFOV.TextChanged
+    Private Sub TxtFOV_TextChanged(sender As Object, e As EventArgs) Handles TxtFOV.TextChanged
         Main.UpdateCameraFromTextBox(Me.TxtFOV)
     End Sub
 End Class
