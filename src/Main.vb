@@ -15,7 +15,6 @@ Partial Public Class Main
     ''' of the selected character.
     ''' </summary>
     Private CameraCtrl() As CameraControl
-    Private f As Boolean
 
     ''' <summary>
     ''' These designer controls are the live row for camera mode 0. They are also the template whose
